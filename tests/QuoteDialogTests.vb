@@ -6,6 +6,18 @@ Public Class QuoteDialogTests
         Find(Of Button)(dialog, "ButtonOK").PerformClick()
     End Sub
 
+    ''' <summary>OK on the dialog as it opens, then Cancel: the messages shown, and whether OK left it open.</summary>
+    Private Shared Function OkOnTheUntouchedDialog(main As Form1, button As String) As (Shown As List(Of String), StayedOpen As Boolean)
+        Dim stayedOpen As Boolean
+        Dim shown = Click(main, button,
+                          Sub(d)
+                              Find(Of Button)(d, "ButtonOK").PerformClick()
+                              stayedOpen = d.Visible
+                              Find(Of Button)(d, "ButtonCancel").PerformClick()
+                          End Sub)
+        Return (shown, stayedOpen)
+    End Function
+
     <Fact>
     Sub AddAppendsTheQuoteToTheUserFile()
         Using main = OpenMain()
@@ -17,17 +29,11 @@ Public Class QuoteDialogTests
 
     <Fact>
     Sub AddWithAnEmptyBoxKeepsTheDialogOpen()
-        Dim stayedOpen As Boolean
         Using main = OpenMain()
-            Dim shown = Click(main, "ButtonAddQuote",
-                              Sub(d)
-                                  TypeAndOk(d, "")
-                                  stayedOpen = d.Visible
-                                  Find(Of Button)(d, "ButtonCancel").PerformClick()
-                              End Sub)
-            Assert.Equal({"Please enter a quote to add."}, shown)
+            Dim result = OkOnTheUntouchedDialog(main, "ButtonAddQuote")
+            Assert.Equal({"Please enter a quote to add."}, result.Shown)
+            Assert.True(result.StayedOpen)
         End Using
-        Assert.True(stayedOpen)
         Assert.False(File.Exists(PathOf("quotes-user.txt")))
     End Sub
 
@@ -50,17 +56,11 @@ Public Class QuoteDialogTests
 
     <Fact>
     Sub EditWithNoQuotePickedKeepsTheDialogOpen()
-        Dim stayedOpen As Boolean
         Using main = OpenMain("Alpha quote.")
-            Dim shown = Click(main, "ButtonEditQuote",
-                              Sub(d)
-                                  Find(Of Button)(d, "ButtonOK").PerformClick()
-                                  stayedOpen = d.Visible
-                                  Find(Of Button)(d, "ButtonCancel").PerformClick()
-                              End Sub)
-            Assert.Equal({"Please select a quote to edit."}, shown)
+            Dim result = OkOnTheUntouchedDialog(main, "ButtonEditQuote")
+            Assert.Equal({"Please select a quote to edit."}, result.Shown)
+            Assert.True(result.StayedOpen)
         End Using
-        Assert.True(stayedOpen)
         Assert.Equal({"Alpha quote."}, File.ReadAllLines(PathOf("quotes-user.txt")))
     End Sub
 
