@@ -88,7 +88,6 @@ Public Class Form1Tests
             Find(Of TextBox)(main, "TextBoxSearch").Text = " River "
             Assert.Empty(Click(main, "ButtonSearch"))
             Dim results = Find(Of RichTextBox)(main, "RichTextBoxResults")
-            Assert.Contains("The RIVER of my own.", expected)
             Assert.Equal(expected, results.Lines.Where(Function(l) l <> ""))
             Dim text = results.Text.ToLower()
             Dim at = text.IndexOf("river")
