@@ -52,6 +52,7 @@ Public Class Form1
 
     Private Sub InitializeQuotes()
         Try
+            Quotes.Clear() ' A day the new schedule leaves out must not keep the old quote
             Dim outputFilePath As String = Path.Combine(Application.StartupPath, QuotesOutputFilePath)
 
             If File.Exists(outputFilePath) Then
@@ -134,70 +135,75 @@ Public Class Form1
             isLoading = True
             Button1.Enabled = False
 
-            ' Load user-added quotes
-            Dim userQuotesPath As String = Path.Combine(Application.StartupPath, UserQuotesFilePath)
-            Dim userQuotes As List(Of String) = If(File.Exists(userQuotesPath),
-                                               File.ReadAllLines(userQuotesPath).ToList(),
-                                               New List(Of String)())
+            ' Finally frees Button1 again even when the rebuild fails partway.
+            Try
+                ' Load user-added quotes
+                Dim userQuotesPath As String = Path.Combine(Application.StartupPath, UserQuotesFilePath)
+                Dim userQuotes As List(Of String) = If(File.Exists(userQuotesPath),
+                                                   File.ReadAllLines(userQuotesPath).ToList(),
+                                                   New List(Of String)())
 
-            ' Pick one distinct random day (0 to 364) for each user quote
-            Dim randomDays As HashSet(Of Integer) = New HashSet(Of Integer)()
-            Dim randomGenerator As New Random()
+                ' Pick one distinct random day (0 to 364) for each user quote
+                Dim randomDays As HashSet(Of Integer) = New HashSet(Of Integer)()
+                Dim randomGenerator As New Random()
 
-            ' Collects one distinct day per user quote. With no user quotes the loop never runs.
-            While randomDays.Count <= userQuotes.Count - 1
-                Dim randomDay As Integer = randomGenerator.Next(365)
-                If Not randomDays.Contains(randomDay) Then
-                    randomDays.Add(randomDay)
-                End If
-            End While
+                ' Collects one distinct day per user quote, for at most the 365 days; later user quotes
+                ' get no day. With no user quotes the loop never runs.
+                While randomDays.Count <= Math.Min(userQuotes.Count, 365) - 1
+                    Dim randomDay As Integer = randomGenerator.Next(365)
+                    If Not randomDays.Contains(randomDay) Then
+                        randomDays.Add(randomDay)
+                    End If
+                End While
 
-            ' Load needed lines from quotes.txt
-            Dim quotesFromFile As List(Of String) = File.ReadAllLines(Path.Combine(Application.StartupPath, QuotesFilePath)).ToList()
+                ' Load needed lines from quotes.txt
+                Dim quotesFromFile As List(Of String) = File.ReadAllLines(Path.Combine(Application.StartupPath, QuotesFilePath)).ToList()
 
-            ' Create a new file to save the quotes for 365 days
-            Using writer As New StreamWriter(outputFilePath)
-                Dim usedIndexes As HashSet(Of Integer) = New HashSet(Of Integer)()
+                ' Create a new file to save the quotes for 365 days
+                Using writer As New StreamWriter(outputFilePath)
+                    Dim usedIndexes As HashSet(Of Integer) = New HashSet(Of Integer)()
 
-                ' Day index 0 to 364 is written as day number 1 to 365.
-                For dayIndex As Integer = 0 To 364
-                    Dim quote As String = String.Empty
-                    Dim quoteAssigned As Boolean = False
+                    ' Day index 0 to 364 is written as day number 1 to 365.
+                    For dayIndex As Integer = 0 To 364
+                        Dim quote As String = String.Empty
+                        Dim quoteAssigned As Boolean = False
 
 
-                    ' If the current day index is part of the random days, use a user-added quote
-                    If randomDays.Contains(dayIndex) Then
-                        ' The day's position in the set's enumeration selects which user quote
-                        ' goes on it.
-                        Dim userQuoteIndex As Integer = randomDays.ToList().IndexOf(dayIndex)
-                        If userQuoteIndex >= 0 AndAlso userQuoteIndex < userQuotes.Count Then
-                            quote = userQuotes(userQuoteIndex)
-                            quoteAssigned = True
+                        ' If the current day index is part of the random days, use a user-added quote
+                        If randomDays.Contains(dayIndex) Then
+                            ' The day's position in the set's enumeration selects which user quote
+                            ' goes on it.
+                            Dim userQuoteIndex As Integer = randomDays.ToList().IndexOf(dayIndex)
+                            If userQuoteIndex >= 0 AndAlso userQuoteIndex < userQuotes.Count Then
+                                quote = userQuotes(userQuoteIndex)
+                                quoteAssigned = True
+                            End If
                         End If
-                    End If
 
-                    ' If not part of the random days or user quote not assigned, use a random quote from quotes.txt
-                    If Not quoteAssigned Then
-                        Dim randomIndex As Integer
-                        ' usedIndexes keeps each bundled line to at most one day per rebuild.
-                        Do
-                            randomIndex = randomGenerator.Next(quotesFromFile.Count)
-                        Loop While usedIndexes.Contains(randomIndex)
-                        quote = quotesFromFile(randomIndex)
-                        usedIndexes.Add(randomIndex)
-                    End If
+                        ' If not part of the random days or user quote not assigned, use a random quote from quotes.txt
+                        If Not quoteAssigned Then
+                            Dim randomIndex As Integer
+                            ' usedIndexes keeps each bundled line to at most one day per rebuild.
+                            Do
+                                randomIndex = randomGenerator.Next(quotesFromFile.Count)
+                            Loop While usedIndexes.Contains(randomIndex)
+                            quote = quotesFromFile(randomIndex)
+                            usedIndexes.Add(randomIndex)
+                        End If
 
-                    ' An empty line from either file leaves that day without an entry.
-                    If Not String.IsNullOrEmpty(quote) Then
-                        writer.WriteLine($"{dayIndex + 1}{ChrW(129)} {quote}")
-                    End If
-                Next
-            End Using
+                        ' An empty line from either file leaves that day without an entry.
+                        If Not String.IsNullOrEmpty(quote) Then
+                            writer.WriteLine($"{dayIndex + 1}{ChrW(129)} {quote}")
+                        End If
+                    Next
+                End Using
 
-            ' Reload quotes from the new file
-            InitializeQuotes()
-            isLoading = False
-            Button1.Enabled = True
+                ' Reload quotes from the new file
+                InitializeQuotes()
+            Finally
+                isLoading = False
+                Button1.Enabled = True
+            End Try
         End If
     End Sub
 

@@ -19,7 +19,7 @@ Public Class FormDeleteQuote
     End Sub
 
     Private Sub ListBoxQuotes_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxQuotes.SelectedIndexChanged
-        SelectedQuote = listBoxQuotes.SelectedItem.ToString()
+        SelectedQuote = listBoxQuotes.SelectedItem?.ToString()
     End Sub
 
     Private Sub ButtonOK_Click(sender As Object, e As EventArgs) Handles ButtonOK.Click

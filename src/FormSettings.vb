@@ -11,6 +11,7 @@ Public Class FormSettings
         ComboBoxFontSize.Items.AddRange({10, 12, 14, 16, 18, 20, 24, 28, 32}.Select(Function(i) i.ToString()).ToArray())
         ' Index 1 selects "12", the second entry in the size list.
         ComboBoxFontSize.SelectedIndex = 1 ' Default font size
+        ComboBoxFontSize.SelectedItem = My.Settings.FontSize.ToString()
 
         ' Populate font style options
         For Each currentStyle As FontStyle In [Enum].GetValues(GetType(FontStyle))
@@ -18,11 +19,11 @@ Public Class FormSettings
             ' SelectedItem straight back.
             ComboBoxFontStyle.Items.Add(currentStyle)
         Next
-        ComboBoxFontStyle.SelectedItem = My.Settings.FontStyle
         ComboBoxFontStyle.SelectedIndex = 0 ' Default font style
+        ComboBoxFontStyle.SelectedItem = My.Settings.FontStyle
 
-        ' Set default text color
-        SelectedTextColor = Color.Black
+        ' Start from the saved text color, so a save without choosing one keeps it
+        SelectedTextColor = Color.FromArgb(My.Settings.TextColor)
         Me.ActiveControl = LabelPreview
 
 

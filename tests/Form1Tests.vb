@@ -41,6 +41,14 @@ Public Class Form1Tests
             Assert.Equal(362, others.Distinct().Count())
             Assert.All(others, Sub(q) Assert.Contains(q, bundled))
             If days.ContainsKey(Date.Now.DayOfYear) Then AssertShows(main, days(Date.Now.DayOfYear), 80)
+
+            ' With more user quotes than days, every day gets a different one of them.
+            Dim many = Enumerable.Range(1, 366).Select(Function(i) $"Own quote {i}.").ToArray()
+            File.WriteAllLines(PathOf("quotes-user.txt"), many)
+            Click(main, "Button1")
+            days = ReadSchedule()
+            Assert.Equal(365, days.Values.Distinct().Count())
+            Assert.All(days.Values, Sub(q) Assert.Contains(q, many))
         End Using
     End Sub
 

@@ -27,6 +27,10 @@ Public Class SettingsTests
             Assert.NotEqual(Color.Black.ToArgb(), chosen.ToArgb())
             AssertStyled(main, 20, FontStyle.Bold, chosen)
 
+            ' Opened again, the dialog starts from the saved settings, so Save alone keeps them.
+            Click(main, "ButtonSettings", Sub(d) Find(Of Button)(d, "ButtonSave").PerformClick())
+            AssertStyled(main, 20, FontStyle.Bold, chosen)
+
             ' Closing the dialog without Save changes nothing.
             Click(main, "ButtonSettings",
                   Sub(d)

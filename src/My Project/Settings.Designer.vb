@@ -26,10 +26,10 @@ Namespace My
         End Property
 
         <Global.System.Configuration.UserScopedSettingAttribute(),
-         Global.System.Configuration.DefaultSettingValueAttribute("0")>
-        Public Property FontStyle() As Integer
+         Global.System.Configuration.DefaultSettingValueAttribute("Regular")>
+        Public Property FontStyle() As Global.System.Drawing.FontStyle
             Get
-                Return CType(Me("FontStyle"), Integer)
+                Return CType(Me("FontStyle"), Global.System.Drawing.FontStyle)
             End Get
             Set
                 Me("FontStyle") = Value
