@@ -24,7 +24,7 @@ Public Class Form1
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim savedFontSize As Integer = My.Settings.FontSize
-        Dim savedFontStyle As FontStyle = CType(My.Settings.FontStyle, FontStyle)
+        Dim savedFontStyle As FontStyle = My.Settings.FontStyle
         ' The setting is stored as a whole ARGB integer, so alpha is restored along with the
         ' colour.
         Dim savedTextColor As Color = Color.FromArgb(My.Settings.TextColor)
